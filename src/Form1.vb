@@ -58,6 +58,7 @@ Public Class Form1
 
         mElemAddr = Text1.Text
         Val(1) = Text4.Text
+        mResChk = ModCom1.WritePLC(mElemAddr, Val, mElemQuan, mRCode)
 
         If Not (mResChk = -1) Then
             Label11.Text = "Bad resp"
@@ -94,7 +95,7 @@ Public Class Form1
     Dim commMsgRec12 As String
 
 
-    Private Sub ModCom2_CommComplete(ByVal MdataMess As Object, ByVal ModNumType As Integer, ByVal MessQuan As Short)
+    Private Sub ModCom2_CommComplete(ByVal MdataMess As Object, ByVal ModNumType As Integer, ByVal MessQuan As Short) Handles ModCom1.CommComplete
         Dim ModCommStr As String
         Dim i As Integer
 
@@ -109,7 +110,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub ModCom2_CommCompleteEx(ByVal CModData As Object, ByVal ModNumType As Integer, ByVal RegQuan As Short, ByVal ErrorStr As String, ByVal RespStatus As Short)
+    Private Sub ModCom2_CommCompleteEx(ByVal CModData As Object, ByVal ModNumType As Integer, ByVal RegQuan As Short, ByVal ErrorStr As String, ByVal RespStatus As Short) Handles ModCom1.CommCompleteEx
 
         commMsgRec5 = ErrorStr
         commMsgRec9 = CStr(ModNumType)
@@ -144,7 +145,7 @@ Public Class Form1
         commMsgRec12 = Eventstr
     End Sub
 
-    Private Sub ModCom2_CommRecBytes(ByVal MdataMess As Object, ByVal MessQuan As Short)
+    Private Sub ModCom2_CommRecBytes(ByVal MdataMess As Object, ByVal MessQuan As Short) Handles ModCom1.CommRecBytes
         Dim ModCommStr As String
         Dim i As Integer
 
@@ -217,6 +218,7 @@ Public Class Form1
 
         mElemAddr = Text1.Text
         Val(1) = Text4.Text
+        mResChk = ModCom1.WritePLC(mElemAddr, Val, mElemQuan, mRCode)
 
         If Not (mResChk = -1) Then
             Label11.Text = "Bad resp"

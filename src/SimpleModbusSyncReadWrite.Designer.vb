@@ -49,6 +49,7 @@ Partial Class SimpleModbusSyncReadWrite
         Me.TextBox1 = New System.Windows.Forms.TextBox
         Me.ReadPLCbtn = New System.Windows.Forms.Button
         Me.OpenPortBtn = New System.Windows.Forms.Button
+        Me.Button1 = New System.Windows.Forms.Button
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label3 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
@@ -378,6 +379,16 @@ Partial Class SimpleModbusSyncReadWrite
         Me.OpenPortBtn.Text = "OpenPort"
         Me.OpenPortBtn.UseVisualStyleBackColor = False
         '
+        'Button1
+        '
+        Me.Button1.BackColor = System.Drawing.Color.Coral
+        Me.Button1.Location = New System.Drawing.Point(244, 62)
+        Me.Button1.Name = "Button1"
+        Me.Button1.Size = New System.Drawing.Size(66, 39)
+        Me.Button1.TabIndex = 48
+        Me.Button1.Text = "Form1"
+        Me.Button1.UseVisualStyleBackColor = False
+        '
         'Label1
         '
         Me.Label1.AutoSize = True
@@ -482,6 +493,7 @@ Partial Class SimpleModbusSyncReadWrite
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.OpenPortBtn)
+        Me.Controls.Add(Me.Button1)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.Frame3)
         Me.Name = "SimpleModbusSyncReadWrite"
@@ -503,6 +515,7 @@ Partial Class SimpleModbusSyncReadWrite
     Public WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents OpenPortBtn As System.Windows.Forms.Button
+    Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents ReadPLCbtn As System.Windows.Forms.Button
     Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
     Friend WithEvents TextBox5 As System.Windows.Forms.TextBox

@@ -233,7 +233,7 @@ Public Class SimpleModbusSyncReadWrite
 
     End Sub
 
-    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Form1.Show()
 
     End Sub

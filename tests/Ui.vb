@@ -6,7 +6,14 @@ Module Ui
             CType(Fill(i), TextBox).Text = CStr(Fill(i + 1))
         Next
         Button.PerformClick()
-        Application.DoEvents()
         Return Result.Text
     End Function
+
+    ' Lets the forms' timers tick a few times.
+    Sub Settle()
+        For i As Integer = 1 To 5
+            Threading.Thread.Sleep(100)
+            Application.DoEvents()
+        Next
+    End Sub
 End Module
