@@ -10,5 +10,5 @@ export MODCOM_COM1=127.0.0.1:5021 MODCOM_COM4=127.0.0.1:5020 MONO_IOMAP=all
 runner=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')xunit.runner.console/2.9.3/tools/net48/xunit.console.exe
 status=0
 xvfb-run -a mono "$runner" tests/bin/Debug/net48/ModcomNetTst1.Tests.dll -parallel none -noappdomain | tee /tmp/modcom-tests.log || status=$?
-sed -nE 's/.*Total: ([0-9]+), Errors: ([0-9]+), Failed: ([0-9]+), Skipped: ([0-9]+).*/echo "tests: $((\1-\2-\3-\4)) passed, $((\2+\3)) failed, \4 skipped"/p' /tmp/modcom-tests.log | tail -1 | sh
+awk '/Total: /{print "tests: " $3-$5-$7-$9 " passed, " $5+$7 " failed, " $9+0 " skipped"}' /tmp/modcom-tests.log
 exit $status

@@ -275,7 +275,7 @@ Public Class ModCom
         Frame.Add(CByte(Check And 255))
         Frame.Add(CByte(Check >> 8))
         SyncLock Gate
-            For Attempt As Integer = 0 To Math.Max(0, CInt(Retries))
+            For Attempt As Integer = 0 To Math.Max(0, Retries)
                 If Link Is Nothing Then
                     Fault = "Port not open"
                     Return Nothing
