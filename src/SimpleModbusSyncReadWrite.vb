@@ -25,7 +25,8 @@ Public Class SimpleModbusSyncReadWrite
         Dim Dum As Int16
 
         Dum = 0
-        ' Empty or non-numeric text throws here, before any request goes out.
+        ' Empty or non-numeric text gives "Bad resp", and no request goes out.
+        If Not IsNumeric(TextBox6.Text) Then Label11.Text = "Bad resp" : Exit Sub
         NumRegsToRead = CShort(TextBox6.Text)
         StartAddress = Me.TextBox5.Text
         Label11.Text = ""
@@ -78,6 +79,7 @@ Public Class SimpleModbusSyncReadWrite
 
         StartAddress = Me.Text1.Text
 
+        If Not IsNumeric(Me.Text4.Text) Then Label11.Text = "Bad resp" : Exit Sub
         WriteValues(1) = CInt(Me.Text4.Text)
 
         WriteResp = ModCom1.WritePLC(StartAddress, WriteValues, NumBytesToWrite, DumInt)
@@ -106,6 +108,7 @@ Public Class SimpleModbusSyncReadWrite
         DumFloat = Me.ModCom1.WordOrder.ioFloatLowByteFirst
         StartAddress = Me.Text1.Text
 
+        If Not IsNumeric(Me.Text4.Text) Then Label11.Text = "Bad resp" : Exit Sub
         WriteValues(1) = CDbl(Me.Text4.Text)
 
         WriteResp = ModCom1.WritePLC(StartAddress, WriteValues, NumBytesToWrite, DumFloat)
@@ -155,6 +158,7 @@ Public Class SimpleModbusSyncReadWrite
         ' reads back differently.
         WordOrder = Me.ModCom1.WordOrder.ioFloatLowByteFirst
 
+        If Not IsNumeric(TextBox6.Text) Then Label11.Text = "Bad resp" : Exit Sub
         NumRegsToRead = CShort(TextBox6.Text)
         StartAddress = Me.TextBox5.Text
         Label11.Text = ""
@@ -184,6 +188,7 @@ Public Class SimpleModbusSyncReadWrite
         DumFloat = 0
 
 
+        If Not IsNumeric(TextBox6.Text) Then Label11.Text = "Bad resp" : Exit Sub
         NumRegsToRead = CShort(TextBox6.Text)
         StartAddress = Me.TextBox5.Text
         Label11.Text = ""
