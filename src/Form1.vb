@@ -95,7 +95,7 @@ Public Class Form1
     Dim commMsgRec12 As String
 
 
-    Private Sub ModCom2_CommComplete(ByVal MdataMess As Object, ByVal ModNumType As Integer, ByVal MessQuan As Short) Handles ModCom1.CommComplete
+    Private Sub ModCom1_CommComplete(ByVal MdataMess As Object, ByVal ModNumType As Integer, ByVal MessQuan As Short) Handles ModCom1.CommComplete
         Dim ModCommStr As String
         Dim i As Integer
 
@@ -110,7 +110,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub ModCom2_CommCompleteEx(ByVal CModData As Object, ByVal ModNumType As Integer, ByVal RegQuan As Short, ByVal ErrorStr As String, ByVal RespStatus As Short) Handles ModCom1.CommCompleteEx
+    Private Sub ModCom1_CommCompleteEx(ByVal CModData As Object, ByVal ModNumType As Integer, ByVal RegQuan As Short, ByVal ErrorStr As String, ByVal RespStatus As Short) Handles ModCom1.CommCompleteEx
 
         commMsgRec5 = ErrorStr
         commMsgRec9 = CStr(ModNumType)
@@ -145,7 +145,7 @@ Public Class Form1
         commMsgRec12 = Eventstr
     End Sub
 
-    Private Sub ModCom2_CommRecBytes(ByVal MdataMess As Object, ByVal MessQuan As Short) Handles ModCom1.CommRecBytes
+    Private Sub ModCom1_CommRecBytes(ByVal MdataMess As Object, ByVal MessQuan As Short) Handles ModCom1.CommRecBytes
         Dim ModCommStr As String
         Dim i As Integer
 
@@ -158,7 +158,7 @@ Public Class Form1
 
     End Sub
 
-    Private Sub ModCom2_CommSendBytes(ByVal MdataMess As Object, ByVal MessQuan As Short) Handles ModCom1.CommSendBytes
+    Private Sub ModCom1_CommSendBytes(ByVal MdataMess As Object, ByVal MessQuan As Short) Handles ModCom1.CommSendBytes
         Dim ModCommStr As String
         Dim i As Integer
 
@@ -265,12 +265,12 @@ Public Class Form1
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
-        Dim mElemAddr As Object, mRCode As Int64
+        Dim mElemAddr As Object, mElemVal As Int64
 
         mElemAddr = TextBox21.Text
         ' The text is implicitly converted to Int64 and throws on non-numeric input.
-        mRCode = TextBox22.Text
-        ModCom2.SetModData(mElemAddr, mRCode)
+        mElemVal = TextBox22.Text
+        ModCom2.SetModData(mElemAddr, mElemVal)
 
     End Sub
 
