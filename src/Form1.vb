@@ -121,8 +121,6 @@ Public Class Form1
             commMsgRec9 = CStr(ModNumType)
         Else
             commMsgRec5 = ErrorStr
-            Dim Ern As Integer
-            Ern = Len(ErrorStr)
             ' Late-bound index; CModData needs an element at index 1 whenever RespStatus is
             ' nonzero.
             commMsgRec4 = CModData(1)
@@ -133,15 +131,10 @@ Public Class Form1
     End Sub
 
     Private Sub ModCom2_CommEventModem(ByVal Eventstr As String, ByVal ModemData As Object, ByVal ModemDataStatus As Boolean)
-        Dim ModCommStr As String
         Dim Len2 As Integer
-        Dim LenEventstr As Integer
-        Dim ModemDatastatusfl As Boolean
 
-        ModCommStr = ""
         ' Late-bound index; ModemData needs an element at index 0.
         Len2 = Len(ModemData(0))
-        ModemDatastatusfl = ModemDataStatus
         commMsgRec12 = Eventstr
     End Sub
 
@@ -229,11 +222,10 @@ Public Class Form1
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
-        Dim mStr As String, mResChk As Short, mElemAddr As String, mRCode As Short
+        Dim mStr As String, mResChk As Short, mElemAddr As String
         Dim mElemQuan As Short
 
         mStr = ""
-        mRCode = 0
         mElemQuan = TextBox6.Text
         mElemAddr = TextBox5.Text
         Label11.Text = ""
@@ -280,7 +272,7 @@ Public Class Form1
     End Sub
     Sub ReadPLCData()
         Dim Val(10) As Double
-        Dim mResChk As Integer, mElemAddr As String, mRCode As Integer
+        Dim mResChk As Integer, mElemAddr As String
         Dim mElemQuan As Integer
 
         Label1.Text = ""

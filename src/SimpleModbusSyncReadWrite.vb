@@ -36,10 +36,10 @@ Public Class SimpleModbusSyncReadWrite
         ReadResp = ModCom1.ReadPLC(StartAddress, ReadValues, NumRegsToRead, Dum)
 
 
-        Me.TextBox1.Text = CDbl(ReadValues(1))
-        Me.TextBox2.Text = CDbl(ReadValues(2))
-        Me.TextBox3.Text = CDbl(ReadValues(3))
-        Me.TextBox4.Text = CDbl(ReadValues(4))
+        Me.TextBox1.Text = ReadValues(1)
+        Me.TextBox2.Text = ReadValues(2)
+        Me.TextBox3.Text = ReadValues(3)
+        Me.TextBox4.Text = ReadValues(4)
 
 
 
@@ -126,11 +126,9 @@ Public Class SimpleModbusSyncReadWrite
         Dim StartAddress As String
         Dim StringToWrite As String
         Dim MaxLength As Int16
-        Dim DumFloat As Int16
 
 
         MaxLength = 1
-        DumFloat = 0
 
 
         StartAddress = Me.Text1.Text
@@ -183,9 +181,7 @@ Public Class SimpleModbusSyncReadWrite
         Dim StartAddress As String
         Dim NumRegsToRead As Int16
         Dim ReadResp As Int16
-        Dim DumFloat As Int16
         ReadValueStr = ""
-        DumFloat = 0
 
 
         If Not IsNumeric(TextBox6.Text) Then Label11.Text = "Bad resp" : Exit Sub
