@@ -69,12 +69,12 @@ Public Class SimpleModbusSyncReadWrite
     End Sub
 
     Private Sub WritePLC()
-        Dim NumBytesToWrite As Int16
+        Dim NumValuesToWrite As Int16
         Dim DumInt As Int16
         Dim WriteResp As Int16
         Dim StartAddress As String
         Dim WriteValues(10) As Integer 'Make this 1 based
-        NumBytesToWrite = 1
+        NumValuesToWrite = 1
         DumInt = 0
 
         StartAddress = Me.Text1.Text
@@ -82,7 +82,7 @@ Public Class SimpleModbusSyncReadWrite
         If Not IsNumeric(Me.Text4.Text) Then Label11.Text = "Bad resp" : Exit Sub
         WriteValues(1) = CInt(Me.Text4.Text)
 
-        WriteResp = ModCom1.WritePLC(StartAddress, WriteValues, NumBytesToWrite, DumInt)
+        WriteResp = ModCom1.WritePLC(StartAddress, WriteValues, NumValuesToWrite, DumInt)
 
         ' Any return value other than -1 is reported as bad.
         If WriteResp <> True Then
@@ -96,22 +96,22 @@ Public Class SimpleModbusSyncReadWrite
 
 
     Private Sub WriteFloat()
-        Dim NumBytesToWrite As Int16
-        Dim DumFloat As Int16
+        Dim NumValuesToWrite As Int16
+        Dim WordOrder As Int16
         Dim WriteResp As Int16
         Dim StartAddress As String
         Dim WriteValues(10) As Double 'Make this 1 based
 
-        NumBytesToWrite = 1
-        DumFloat = 0  'Signals to use default word order of ModCom. For backward compatabilty
+        NumValuesToWrite = 1
+        WordOrder = 0  'Signals to use default word order of ModCom. For backward compatabilty
         ' This replaces the 0 set above, so the float is sent low byte first.
-        DumFloat = Me.ModCom1.WordOrder.ioFloatLowByteFirst
+        WordOrder = Me.ModCom1.WordOrder.ioFloatLowByteFirst
         StartAddress = Me.Text1.Text
 
         If Not IsNumeric(Me.Text4.Text) Then Label11.Text = "Bad resp" : Exit Sub
         WriteValues(1) = CDbl(Me.Text4.Text)
 
-        WriteResp = ModCom1.WritePLC(StartAddress, WriteValues, NumBytesToWrite, DumFloat)
+        WriteResp = ModCom1.WritePLC(StartAddress, WriteValues, NumValuesToWrite, WordOrder)
 
         If WriteResp <> True Then
             Label11.Text = "Bad resp"
